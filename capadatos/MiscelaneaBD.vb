@@ -1,7 +1,7 @@
 Namespace Global.samcore
     Public Class MiscelaneaBD
         Public Shared Function f_str_AsegurarSQL(p_strValor As String, p_blnRecortar As Boolean) As String
-            Return Replace(p_strValor, "'", "''")
+            Return Replace(If(p_blnRecortar, Trim(p_strValor), p_strValor), "'", "''")
         End Function
     End Class
 End Namespace

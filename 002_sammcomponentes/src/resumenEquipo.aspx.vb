@@ -1,7 +1,7 @@
 Public Class resumenEquipo
     Inherits System.Web.UI.Page
 
-    Protected Sub Page_Load(sender As Object, e As System.EventArgs)
+    Protected Sub Page_Load()
         Dim lctl As Componente = LoadControl("resumenEquipo.ascx")
         Controls.Add(lctl)
         lctl.s_enlazar(Request.QueryString("id"))
