@@ -3,7 +3,7 @@ Public Class Componente
 
     Protected a_int_idRegistro As Integer
 
-    Public Overridable Sub s_enlazar(p_id As Integer)
+    Public Overridable Sub s_enlazar(ByVal p_id As Integer)
         a_int_idRegistro = p_id
     End Sub
 End Class
