@@ -2,7 +2,7 @@ Public Class controles_equ_inc_resumenEquipo
     Inherits samm_componentes.Componente
 
     Public Overrides Sub s_enlazar(ByVal p_id As Integer)
-        Dim ltbl_datos As New DataTable
+        Dim ltbl_datos As DataTable
         MyBase.s_enlazar(p_id)
         a_int_idRegistro = p_id
 
