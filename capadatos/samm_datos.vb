@@ -1,5 +1,5 @@
 Public Class BD
-    Public Shared Function f_dtt_consultar(p_strSQL As String, ParamArray p_valores() As Object) As DataTable
+    Public Shared Function f_dtt_consultar(ByVal p_strSQL As String, ParamArray p_valores() As Object) As DataTable
         Dim ladp As New Mono.Data.Sqlite.SqliteDataAdapter(p_strSQL, "Data Source=App_Data/samm.db")
         f_dtt_consultar = New DataTable
         For Each lvalor In p_valores
@@ -10,7 +10,7 @@ Public Class BD
 End Class
 
 Public Class seg_sesion
-    Public Shared Function f_dttseg_sesiones(p_strFiltro As String, p_strOrden As String, p_strColumnas As String, p_strAgrupar As String) As DataTable
+    Public Shared Function f_dttseg_sesiones(ByVal p_strFiltro As String, ByVal p_strOrden As String, ByVal p_strColumnas As String, ByVal p_strAgrupar As String) As DataTable
         Return BD.f_dtt_consultar("SELECT " & p_strColumnas & " FROM seg_sesion WHERE " & p_strFiltro &
             If(p_strAgrupar = "", "", " GROUP BY " & p_strAgrupar) & If(p_strOrden = "", "", " ORDER BY " & p_strOrden))
     End Function
@@ -19,7 +19,7 @@ End Class
 Public Class equ_equipo
     Private a_str_eid As String
 
-    Public Sub New(p_id As Integer, p_idUsuario As Integer)
+    Public Sub New(ByVal p_id As Integer, ByVal p_idUsuario As Integer)
         For Each lrow As DataRow In BD.f_dtt_consultar("SELECT eid FROM equ_equipo WHERE id = ?", p_id).Rows
             a_str_eid = lrow(0)
         Next
@@ -29,7 +29,7 @@ Public Class equ_equipo
         Return a_str_eid
     End Function
 
-    Public Shared Function f_dtt_resumenEquipo(p_id As Integer, p_eid As String) As DataTable
+    Public Shared Function f_dtt_resumenEquipo(ByVal p_id As Integer, ByVal p_eid As String) As DataTable
         Return BD.f_dtt_consultar("SELECT * FROM equ_equipo WHERE id = ? AND eid = ?", p_id, p_eid)
     End Function
 End Class
